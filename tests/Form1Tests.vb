@@ -1,6 +1,6 @@
 ''' <summary>
-''' Drives Form1 as the program joins it, with a resources.resx of the tests' own in the working
-''' directory. No test closes Form1: Form1_FormClosing calls KillApp, which would end the run.
+''' Drives Form1 as the program joins it, with a resources.resx of the tests' own in the program
+''' folder. No test closes Form1: Form1_FormClosing calls KillApp, which would end the run.
 ''' </summary>
 Public Class Form1Tests
     Dim strFolder As String = Path.Combine(Path.GetTempPath(), "GoalPlannerTests")
@@ -9,7 +9,11 @@ Public Class Form1Tests
         'LEFT AND BOTTOM AD BOXES SHOWN, NOTHING STORED YET
         Directory.CreateDirectory(strFolder)
         Directory.SetCurrentDirectory(strFolder)
+        'A RESX IN THE WORKING DIRECTORY THAT THE PROGRAM MUST NOT READ
         Using resx As New ResXResourceWriter("resources.resx")
+            resx.AddResource("txtName", "Working Directory")
+        End Using
+        Using resx As New ResXResourceWriter(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "resources.resx"))
             resx.AddResource("txtName", "Test Planner")
             resx.AddResource("txtCompanyName", "Test Company")
             resx.AddResource("chkInsertBottomAd", True)
