@@ -98,7 +98,7 @@ Public Class Form1Tests
                          Try
                              frm.btnSave.PerformClick()
                          Catch ex As ComponentModel.Win32Exception
-                             'MONO CANNOT HAND THE FILE ON (NOTES.md 8); IT IS WRITTEN BEFORE
+                             'MONO'S PROCESS.START CANNOT HAND THE FILE ON; IT IS WRITTEN BEFORE
                          End Try
                      End Sub,
                      Sub(frmDialog)
